@@ -1,0 +1,6 @@
+''' <summary>
+''' All settings live in InitializeComponent: opens minimized, not shown in taskbar.
+''' </summary>
+Public Class Dum1
+
+End Class
