@@ -140,6 +140,8 @@ Friend Class Plot_Display
         Else
             Prt_Width = CInt(e.PageSettings.PrintableArea.Height)
             Prt_Height = CInt(e.PageSettings.PrintableArea.Width)
+            ' Mono leaves PrintableArea empty; the page's bounds then stand in for it.
+            If Prt_Width = 0 Then Prt_Width = e.PageBounds.Height : Prt_Height = e.PageBounds.Width
         End If
         ' When printing all, each page steps Sel_This by one. Reaching Sel_Max clears the flag, so
         ' that page sets HasMorePages False and ends the job. With Sel_Max 3, the pages print

@@ -139,6 +139,8 @@ Friend Class Plot_Select
         Else
             Prt_Width = e.PageSettings.PrintableArea.Height
             Prt_Height = e.PageSettings.PrintableArea.Width
+            ' Mono leaves PrintableArea empty; the page's bounds then stand in for it.
+            If Prt_Width = 0 Then Prt_Width = e.PageBounds.Height : Prt_Height = e.PageBounds.Width
         End If
 
         If PrintAll_Flag Then
