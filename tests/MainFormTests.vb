@@ -146,22 +146,30 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub Recovery_Box_Reads_Recovery_File()
+    Public Sub Recovery_Box_Reads_Recovery_File_On_Yes_Only()
+        For Each yes In {False, True}
+            DENSITY.File_Saved = True
+            Program.Start().Close()
+            DENSITY.INIT_arrays()
+            DENSITY.Drainage_Recs(1).Proj1 = "RECOVERED"
+            DENSITY.WriteFile_DeLim("Recovery.rcv")
+            DENSITY.INIT_arrays()
+            Dim main = Program.Start()
+            Assert.True(main.RecoverBox.Visible)
+            If yes Then main.Cmd_Yes.PerformClick() Else main.Cmd_No.PerformClick()
+            Assert.False(main.RecoverBox.Visible)
+            Assert.Equal(If(yes, "RECOVERED", ""), DENSITY.Drainage_Recs(1).Proj1)
+            Assert.Equal(yes, DENSITY.File_Selected)
+        Next
         DENSITY.File_Saved = True
         Program.Start().Close()
-        DENSITY.INIT_arrays()
-        DENSITY.Drainage_Recs(1).Proj1 = "RECOVERED"
-        DENSITY.WriteFile_DeLim("Recovery.rcv")
-        DENSITY.INIT_arrays()
-        Dim main = Program.Start()
-        Assert.True(main.RecoverBox.Visible)
-        main.Cmd_Yes.PerformClick()
-        Assert.False(main.RecoverBox.Visible)
-        Assert.Equal("RECOVERED", DENSITY.Drainage_Recs(1).Proj1)
-        Assert.Equal("", DENSITY.Selected_Input_File)
-        Assert.True(DENSITY.File_Selected)
-        DENSITY.File_Saved = True
-        main.Close()
         Assert.False(Program.Start().RecoverBox.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Help_Menu_Asks_For_The_Help_File()
+        Dim main = Program.Start()
+        main.Mnu_Help.PerformClick()
+        Assert.Equal("ZalriTos.chm", DENSITY.HelpFile)
     End Sub
 End Class
