@@ -22,7 +22,7 @@ Partial Friend Class Form2
         'first delete all files that end with .IPF
         Dim files = My.Computer.FileSystem.GetFiles( _
         My.Application.Info.DirectoryPath, _
-         FileIO.SearchOption.SearchTopLevelOnly, "*.IPF")
+         FileIO.SearchOption.SearchTopLevelOnly, "*.ipf")
         ' Clears every .IPF file in the application folder, so after a build only the files for
         ' this selection are there.
         For Each fil As String In files

@@ -164,9 +164,9 @@ Private Sub Btn_Exit_Click(sender As Object, e As System.EventArgs) Handles Btn_
     For Each foundFile As String In _
     My.Computer.FileSystem.GetFiles( _
         My.Application.Info.DirectoryPath, _
-        Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.IPF")
+        Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.ipf")
 
-        ' Deletes every *.IPF file at the top level of the install directory.
+        ' Deletes every *.ipf plot file at the top level of the install directory.
         My.Computer.FileSystem.DeleteFile(foundFile)
     Next
 

@@ -15,7 +15,7 @@ Partial Friend Class form1
         With My.Computer.FileSystem
             ' On Error Resume Next stays in force for the rest of this handler, so any failing
             ' step below is skipped and the build carries on with the next statement.
-            For Each Datta In .GetFiles(My.Application.Info.DirectoryPath, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.IPF")
+            For Each Datta In .GetFiles(My.Application.Info.DirectoryPath, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.ipf")
                 IO.File.Delete(Datta)
             Next Datta
         End With

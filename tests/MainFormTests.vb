@@ -134,14 +134,14 @@ Public Class MainFormTests
     Public Sub Exit_Deletes_Plot_Files_And_Recovery()
         Dim main = Program.Start()
         Dim folder = Global.ZalriTo.My.MyProject.Application.Info.DirectoryPath
-        File.WriteAllText(Path.Combine(folder, "DRAIN001.IPF"), "")
+        File.WriteAllText(Path.Combine(folder, "DRAIN001.ipf"), "")
         File.WriteAllText("Recovery.rcv", "")
         DENSITY.File_Saved = False
         Answering(Sub() main.Btn_Exit.PerformClick(), "Yes")
         Assert.True(main.Visible)
         Answering(Sub() main.Btn_Exit.PerformClick(), "No")
         Assert.True(main.IsDisposed)
-        Assert.False(File.Exists(Path.Combine(folder, "DRAIN001.IPF")))
+        Assert.False(File.Exists(Path.Combine(folder, "DRAIN001.ipf")))
         Assert.False(File.Exists("Recovery.rcv"))
     End Sub
 
