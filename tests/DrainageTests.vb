@@ -8,10 +8,7 @@ Imports System.IO
 Public Class DrainageTests
 
     Private Shared Function OpenDrainage() As form1
-        Dim main = Program.Start()
-        DENSITY.File_Saved = True
-        main.Eng_Opt.PerformClick()
-        main.Cmd_New_File.PerformClick()
+        Program.NewFile()
         Dim drainage = Global.ZalriTo.My.MyProject.Forms.form1
         drainage.Show()
         Return drainage
@@ -27,12 +24,6 @@ Public Class DrainageTests
         If flowLine IsNot Nothing Then drainage.Fos1.Text = flowLine
         drainage.Bos1.Focus()
         drainage.Fos2.Text = drainage.Fos1.Text
-    End Sub
-
-    ' Clicks a button as the mouse does, focus first.
-    Private Shared Sub Click(ByVal button As Button)
-        button.Focus()
-        button.PerformClick()
     End Sub
 
     <Fact>

@@ -8,10 +8,7 @@ Imports System.IO
 Public Class EmbankmentTests
 
     Private Shared Function OpenEmbankment() As Form2
-        Dim main = Program.Start()
-        DENSITY.File_Saved = True
-        main.Eng_Opt.PerformClick()
-        main.Cmd_New_File.PerformClick()
+        Program.NewFile()
         Dim embankment = Global.ZalriTo.My.MyProject.Forms.Form2
         embankment.Show()
         Return embankment
@@ -36,11 +33,6 @@ Public Class EmbankmentTests
     Private Shared Sub PressEnter(ByVal field As Control)
         field.Focus()
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(field, {New KeyEventArgs(Keys.Enter)})
-    End Sub
-
-    Private Shared Sub Click(ByVal button As Button)
-        button.Focus()
-        button.PerformClick()
     End Sub
 
     <Fact>
