@@ -51,11 +51,13 @@ Public MustInherit Class NumericBox
 
     Protected Overrides Sub OnLeave(ByVal e As EventArgs)
         Dim value As Double
-        If Text.Trim = "" Then
-            If Not AllowNull Then Text = Shown(Math.Max(MinValue, Math.Min(MaxValue, 0)), "0")
-        ElseIf Double.TryParse(Text, value) Then
+        If Double.TryParse(Text, value) Then
             Dim held As Double = Math.Max(MinValue, Math.Min(MaxValue, value))
             Text = Shown(held, If(held = value, Text, held.ToString()))
+        ElseIf AllowNull Then
+            Text = ""
+        Else
+            Text = Shown(Math.Max(MinValue, Math.Min(MaxValue, 0)), "0")
         End If
         MyBase.OnLeave(e)
     End Sub
