@@ -1,5 +1,6 @@
 ''' <summary>
-''' Starts the program's main form as the program does, once for all tests.
+''' Shows the program's main form as the program creates it: the one instance, or a new one once
+''' the last was closed.
 ''' </summary>
 Module Program
     Function Start() As Main_Form
