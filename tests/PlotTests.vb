@@ -11,7 +11,6 @@ Public Class PlotTests
     Private Shared Sub WriteSheets()
         Program.Start()
         DENSITY.INIT_arrays()
-        Array.Clear(DENSITY.Selected_Plot_Files, 0, DENSITY.Selected_Plot_Files.Length)
         For i = 0 To 250
             DENSITY.Selected_Plot_Files(i).IPF_Desc = ""
         Next
