@@ -126,7 +126,7 @@ Partial Friend Class Form2
     ''' station lines are not copied.
     ''' </summary>
     Private Sub Cmd_Copy_Prev_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Cmd_Copy_Prev.Click
-        If DENSITY.Rec002_count > 0 Then
+        If DENSITY.Rec002_count > 1 Then
             Project1.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Proj1.Trim
             Surface_Thickness.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Surfthk.Trim
             BaseThickness.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Basethk.Trim
