@@ -118,12 +118,15 @@ Friend Class Plot_Display
         PrintAll_Flag = True
         Plot_Print.Prt_Plot_Flag = True
         ' Print_PrintPage adds one before each page, so starting from 0 makes the first printed
-        ' page sheet 1.
+        ' page sheet 1; the sheet on screen is put back afterwards.
+        Dim Shown_Sheet As Integer = Plot_Print.Sel_This
         Plot_Print.Sel_This = 0
         DENSITY.PrtPlotDoc = PreparePrintDocument()
         DENSITY.PrtPlotDoc.Print()
         Plot_Print.Prt_Plot_Flag = False
         PrintAll_Flag = False
+        Plot_Print.Sel_This = Shown_Sheet
+        Plot_Print.Ipf_Name = DENSITY.Selected_Plot_Files(Plot_Print.Sel_This).IPF_Fname
         RemoveHandler DENSITY.PrtPlotDoc.PrintPage, AddressOf Print_PrintPage
     End Sub
     Private Function PreparePrintDocument() As System.Drawing.Printing.PrintDocument

@@ -61,6 +61,27 @@ Public Class PlotTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Plot_View_Keeps_Its_Sheet_After_Print_All()
+        WriteSheets()
+        DENSITY.PrtPlotDoc.PrintController = New NoPrinter()
+        Dim list = Global.ZalriTo.My.MyProject.Forms.Plot_Select
+        list.Show()
+        ' The view opens on the first sheet, as "Start Display at Selected Item" opens it.
+        Plot_Print.Sel_This = 1
+        Plot_Print.Ipf_Name = DENSITY.Selected_Plot_Files(1).IPF_Fname
+        Dim view = Global.ZalriTo.My.MyProject.Forms.Plot_Display
+        view.Show()
+        Try
+            Answering(Sub() view.Mnu_Print_All.PerformClick(), "OK")
+            Assert.Equal("DRAIN001.ipf", Plot_Print.Ipf_Name)
+            view.Mnu_Exit.PerformClick()
+            Assert.True(view.IsDisposed)
+        Finally
+            list.Close()
+        End Try
+    End Sub
+
     ' Takes the printed pages on a bitmap, for a machine with no printer.
     Private Class NoPrinter
         Inherits PrintController
