@@ -1,7 +1,7 @@
 ' Stand-in for the commercial FarPoint.Win.Input numeric input controls, which no registry
 ' serves. Written from the program's own use of them: text boxes that take only a number,
-' keep it within MinValue..MaxValue when left and show an FpDouble's DecimalPlaces. The other
-' properties the forms set are kept and do nothing.
+' keep it within MinValue..MaxValue and show an FpDouble's DecimalPlaces when left or when the
+' program's code sets it. The other properties the forms set are kept and do nothing.
 
 Public Enum HorizontalAlignment
     Near
@@ -49,15 +49,31 @@ Public MustInherit Class NumericBox
         MyBase.OnKeyPress(e)
     End Sub
 
+    ''' <summary>
+    ''' A number set by the program's code shows as it does once left; what the user types goes
+    ''' in by keys, not through here, and stays as typed until the box is left.
+    ''' </summary>
+    Public Overrides Property Text As String
+        Get
+            Return MyBase.Text
+        End Get
+        Set(ByVal value As String)
+            Dim number As Double
+            If Double.TryParse(value, number) Then
+                Dim held As Double = Math.Max(MinValue, Math.Min(MaxValue, number))
+                value = Shown(held, If(held = number, value, held.ToString()))
+            End If
+            MyBase.Text = value
+        End Set
+    End Property
+
     Protected Overrides Sub OnLeave(ByVal e As EventArgs)
-        Dim value As Double
-        If Double.TryParse(Text, value) Then
-            Dim held As Double = Math.Max(MinValue, Math.Min(MaxValue, value))
-            Text = Shown(held, If(held = value, Text, held.ToString()))
+        If Double.TryParse(Text, Nothing) Then
+            Text = Text
         ElseIf AllowNull Then
             Text = ""
         Else
-            Text = Shown(Math.Max(MinValue, Math.Min(MaxValue, 0)), "0")
+            Text = "0"
         End If
         MyBase.OnLeave(e)
     End Sub
