@@ -20,7 +20,7 @@ Public Class LineBorder
 End Class
 
 ''' <summary>
-''' What FpDouble and FpInteger share: the key filter and the range held on leaving.
+''' What FpDouble and FpInteger share: the key filter, and the range held on leaving or on a set.
 ''' </summary>
 Public MustInherit Class NumericBox
     Inherits TextBox
