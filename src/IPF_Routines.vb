@@ -185,9 +185,9 @@ Module IPF_Routines
         Select Case CDec(Drainage_Recs(r001).Length_str)
             Case 0 To 50
                 vgrid = 1
-            Case 51 To 200
+            Case 50 To 200
                 vgrid = 2
-            Case 201 To 500
+            Case 200 To 500
                 vgrid = 5
             Case Else
                 vgrid = 10
@@ -719,22 +719,22 @@ plotpipe:
 
         undercut = 0.0
         ' Each present layer takes 0.05 of the page height from the elevation grid, and the layers
-        ' are then drawn between yend and 0.8. Pads are counted by their label field, base and
-        ' subgrade by their thickness field. The surface adds thickness but no band. Six layers
+        ' are then drawn between yend and 0.8. Pads are counted by their label or thickness, base
+        ' and subgrade by their thickness field. The surface adds thickness but no band. Six layers
         ' give at most 0.3.
-        If REC002(R002).Pad1lbl.Trim <> "" Then
+        If REC002(R002).Pad1lbl.Trim <> "" Or Str_2_Real(REC002(R002).Pad1thk) > 0 Then
             undercut = undercut + 0.05
         End If
 
-        If REC002(R002).Pad2lbl.Trim <> "" Then
+        If REC002(R002).Pad2lbl.Trim <> "" Or Str_2_Real(REC002(R002).Pad2thk) > 0 Then
             undercut = undercut + 0.05
         End If
 
-        If REC002(R002).Pad3lbl.Trim <> "" Then
+        If REC002(R002).Pad3lbl.Trim <> "" Or Str_2_Real(REC002(R002).Pad3thk) > 0 Then
             undercut = undercut + 0.05
         End If
 
-        If REC002(R002).Pad4lbl.Trim <> "" Then
+        If REC002(R002).Pad4lbl.Trim <> "" Or Str_2_Real(REC002(R002).Pad4thk) > 0 Then
             undercut = undercut + 0.05
         End If
 
@@ -1259,8 +1259,8 @@ plotpipe:
             PrintLine(nn, r)
 
             ' Lift lines every plot_pad up through the layer. This loop needs a positive step.
-            ' plot_pad is positive only when undercut is, that is, when a pad label or the base or
-            ' subgrade thickness field was non-blank.
+            ' plot_pad is positive only when undercut is, that is, when a pad label or thickness or
+            ' the base or subgrade thickness field was non-blank, so every layer drawn has one.
             For i = fb1 To fs1 Step plot_pad
 
                 j = j + 1
@@ -1407,6 +1407,9 @@ plotpipe:
             PrintLine(nn, r)
 
 
+        Else
+            ' With no Pad 1, the next pad continues down from the layer above.
+            b2 = b1
         End If
 
         If Str_2_Real(REC002(R002).Pad2thk) > 0 Then
@@ -1472,6 +1475,9 @@ plotpipe:
             r = r & Format_Number((t3 * 8.5).ToString, "0.00|", 7) & Format_Number((t3 * 8.5).ToString, "0.00|", 7)
 
             PrintLine(nn, r)
+        Else
+            ' With no Pad 2, the next pad continues down from the layer above.
+            b3 = b2
         End If
 
         If Str_2_Real(REC002(R002).Pad3thk) > 0 Then
@@ -1532,6 +1538,9 @@ plotpipe:
             r = r & Format_Number((t4 * 8.5).ToString, "0.00|", 7) & Format_Number((t4 * 8.5).ToString, "0.00|", 7)
 
             PrintLine(nn, r)
+        Else
+            ' With no Pad 3, the next pad continues down from the layer above.
+            b4 = b3
         End If
 
         If Str_2_Real(REC002(R002).Pad4thk) > 0 Then

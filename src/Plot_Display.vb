@@ -8,6 +8,7 @@ Friend Class Plot_Display
 	Private PrintAll_Flag As Boolean
 	
 	Private Sub Plot_Display_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+		Plot_Print.gr.Dispose()
 		Me.Dispose()
 	End Sub
 	Private Sub Plot_Display_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -27,11 +28,11 @@ Friend Class Plot_Display
 		End If 
 		If Plot_Print.Sel_This = Plot_Print.Sel_Max Then 
 			Mnu_Next.Enabled = False
-			Mnu_Prev.BackColor = System.Drawing.Color.LightGreen
+			If Mnu_Prev.Enabled Then Mnu_Prev.BackColor = System.Drawing.Color.LightGreen
 			Mnu_Next.BackColor = System.Drawing.Color.Red
 		End If 
-		' This Graphics is kept in Plot_Print.gr and reused by Paint, Next and Prev, and only
-		' Return disposes it.
+		' This Graphics is kept in Plot_Print.gr and reused by Paint, Next and Prev, and closing
+		' the view disposes it.
 		Plot_Print.gr = Me.CreateGraphics
 		Call Plot_Print.Read_Ipf_File(Plot_Print.Ipf_Name, Plot_Print.gr, Me.ClientSize.Width, Me.ClientSize.Height)
 	End Sub

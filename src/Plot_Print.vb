@@ -287,6 +287,7 @@ Module Plot_Print
         End If
         ' The sheet transform is restored so the following records draw unflipped.
         gr.Transform = Origwldw
+        DrawSymFont.Dispose() : DrawSymBrush.Dispose() : stringFormat.Dispose()
     End Sub
     Public Sub Draw_Text2(ByVal gr As Graphics)
         Dim Origwldw As Drawing2D.Matrix
@@ -317,6 +318,7 @@ Module Plot_Print
             gr.RotateTransform(0)
         End If
         gr.Transform = Origwldw
+        DrawSymFont.Dispose() : DrawSymBrush.Dispose() : stringFormat.Dispose()
     End Sub
 
 End Module

@@ -138,4 +138,26 @@ Public Class EmbankmentTests
         Assert.StartsWith("   4  13+00 | SR 5 LT", DENSITY.Selected_Plot_Files(2).IPF_Desc)
         embankment.Mnu_Return.PerformClick()
     End Sub
+
+    <Fact>
+    Public Sub Pads_Plot_Below_The_Layers_Above_Them()
+        Program.NewFile()
+        For card = 1 To 2
+            DENSITY.Recline(1, 1, card) = New DENSITY.embank_line_record With {.P1_sta = "12", .P1_plus = "00", .P1_elevation = "100", .P2_sta = "13", .P2_plus = "00", .P2_elevation = "101",
+                .P3_sta = "", .P4_sta = "", .P5_sta = "", .P6_sta = ""}
+        Next
+        DENSITY.REC002(1).Proj1 = "12345678901"
+        ' A pad thickness with no label, base or subgrade still gives a sheet.
+        DENSITY.REC002(1).Pad1thk = "0.5"
+        Assert.True(Task.Run(Sub() IPF_Routines.ipf_embank(1, 1, 0)).Wait(20000))
+        ' With no Pad 1, Pad 2 lies below the base.
+        DENSITY.REC002(1).Pad1thk = ""
+        DENSITY.REC002(1).Basethk = "1.0"
+        DENSITY.REC002(1).Pad2lbl = "SHSG"
+        DENSITY.REC002(1).Pad2thk = "0.5"
+        IPF_Routines.ipf_embank(1, 1, 0)
+        Dim labels = File.ReadAllLines(Path.Combine(DENSITY.TmpPath, "EMB01001.ipf")).Where(Function(l) l.StartsWith("SYMBOL2")).ToDictionary(
+            Function(l) l.Split("|"c)(6).Substring(0, 4), Function(l) CDbl(l.Split("|"c)(2)))
+        Assert.True(labels("SHSG") < labels("BASE"))
+    End Sub
 End Class
