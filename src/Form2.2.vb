@@ -16,8 +16,8 @@ Partial Friend Class Form2
 
         DENSITY.cancel_build = 0
 
-        ' From here on any runtime error skips to the next statement, so a file that cannot be
-        ' deleted does not stop the build.
+        ' While the old files are deleted, any runtime error skips to the next statement, so a file
+        ' that cannot be deleted does not stop the build.
         On Error Resume Next
         'first delete all files that end with .IPF
         Dim files = My.Computer.FileSystem.GetFiles( _
@@ -28,6 +28,8 @@ Partial Friend Class Form2
         For Each fil As String In files
             System.IO.File.Delete(fil)
         Next
+        ' Any later failure, such as a start page that is no number, ends the build with a message.
+        On Error GoTo Build_Failed
 
         ' Same two steps as FormClosing: the current screen is stored and the recovery file
         ' written before the arrays are scanned below, so unsaved edits are included.
@@ -120,6 +122,9 @@ Partial Friend Class Form2
 
 
         Plot_Select.ShowDialog()
+        Exit Sub
+Build_Failed:
+        MyResult = System.Windows.Forms.MessageBox.Show("Plots not prepared: " & Err.Description, "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
     End Sub
     ''' <summary>
     ''' Fills the header fields from the header just before the current one; Undercut and the
@@ -158,16 +163,16 @@ Partial Friend Class Form2
         If MyResult = IDNO Then Exit Sub
 
         ' Headers after the current one move down one slot together with all their lines, and slot
-        ' 50 is then reset to the empty REC002a.
+        ' 50 and its lines are then reset to the empty REC002a and Reclinea.
         For Rec_num As Integer = DENSITY.Rec002_count + 1 To 50
 
             DENSITY.REC002(Rec_num - 1) = DENSITY.REC002(Rec_num)
             For l As Integer = 1 To 250
                 DENSITY.Recline(Rec_num - 1, l, 1) = DENSITY.Recline(Rec_num, l, 1)
                 DENSITY.Recline(Rec_num - 1, l, 2) = DENSITY.Recline(Rec_num, l, 2)
+                DENSITY.Recline(Rec_num, l, 1) = DENSITY.Reclinea(1, 1, 1)
+                DENSITY.Recline(Rec_num, l, 2) = DENSITY.Reclinea(1, 1, 1)
             Next l
-            DENSITY.Recline(Rec_num, 250, 1) = DENSITY.Reclinea(1, 1, 1)
-            DENSITY.Recline(Rec_num, 250, 1) = DENSITY.Reclinea(1, 1, 1)
         Next Rec_num
         DENSITY.REC002(50) = DENSITY.REC002a
         populate_Screen(DENSITY.Rec002_count, DENSITY.Recline_count)
@@ -181,12 +186,15 @@ Partial Friend Class Form2
         msg = "Confirm Record Deletion"
         MyResult = System.Windows.Forms.MessageBox.Show(msg, "Delete Current Record", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
         If MyResult = IDNO Then Exit Sub
-        ' Lines after the current one, within the current header only, move down one slot.
+        ' Lines after the current one, within the current header only, move down one slot, and
+        ' the last slot is emptied.
         For Rec_num As Integer = DENSITY.Recline_count + 1 To 250
 
             DENSITY.Recline(DENSITY.Rec002_count, Rec_num - 1, 1) = DENSITY.Recline(DENSITY.Rec002_count, Rec_num, 1)
             DENSITY.Recline(DENSITY.Rec002_count, Rec_num - 1, 2) = DENSITY.Recline(DENSITY.Rec002_count, Rec_num, 2)
         Next Rec_num
+        DENSITY.Recline(DENSITY.Rec002_count, 250, 1) = DENSITY.Reclinea(1, 1, 1)
+        DENSITY.Recline(DENSITY.Rec002_count, 250, 2) = DENSITY.Reclinea(1, 1, 1)
 
         populate_Screen(DENSITY.Rec002_count, DENSITY.Recline_count)
 

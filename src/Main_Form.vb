@@ -207,8 +207,6 @@ Private Sub Cmd_Open_File_Click(sender As Object, e As System.EventArgs) Handles
             Exit Sub
         End If
     End If
-    DENSITY.INIT_arrays() 'Clean up the arrays
-
     'Make the dialog window do what we want
     'Add open directory as path of last data file
     CMDialog1Open.DefaultExt = DENSITY.File_Mask
@@ -226,9 +224,11 @@ Private Sub Cmd_Open_File_Click(sender As Object, e As System.EventArgs) Handles
     'Open the Window 
     MyResult = CMDialog1Open.ShowDialog()
 
+    ' Cancel leaves the records and the file name as they were.
     If MyResult = DialogResult.Cancel Then
         Exit Sub
     Else
+        DENSITY.INIT_arrays() 'Clean up the arrays
         DENSITY.Selected_Input_File = CMDialog1Open.FileName 'set Open File name and path
         File_Information = My.Computer.FileSystem.GetFileInfo(DENSITY.Selected_Input_File)
         Label1.Text = File_Information.Name 'Write out file name to Main File

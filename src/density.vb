@@ -348,7 +348,8 @@ Module DENSITY
 		REC002a.Pad4lbl = ""
 		REC002a.Pad4thk = ""
 		REC002a.Undercut = ""
-		
+		' The empty line that deletions copy in, with blank fields.
+		Reclinea(1, 1, 1) = Recline(1, 1, 1)
 		
 	End Sub
 	
@@ -507,7 +508,7 @@ Module DENSITY
         Drainage_Recs(rcount).Top_of_str_1 = Rec.Substring(17, 24 - 17).Trim   '  SUBSTR$(REC,18,24)
         Drainage_Recs(rcount).Fl_of_str_1 = Rec.Substring(24, 31 - 24).Trim  ' SUBSTR$(REC,25,31)
         Drainage_Recs(rcount).BOTTOM_of_str_1 = Rec.Substring(31, 38 - 31).Trim  ' SUBSTR$(REC,32,38)
-        Drainage_Recs(rcount).Str_no_2 = Rec.Substring(38, 44 - 38).Trim       'SUBSTR$(REC,39,44)
+        Drainage_Recs(rcount).Str_no_2 = Rec.Substring(38, 43 - 38).Trim       'SUBSTR$(REC,39,43)
         Drainage_Recs(rcount).Top_of_str_2 = Rec.Substring(43, 50 - 43).Trim  'SUBSTR$(REC,45,51)
         Drainage_Recs(rcount).Fl_of_str_2 = Rec.Substring(50, 57 - 50).Trim       'SUBSTR$(REC,52,58)
         Drainage_Recs(rcount).BOTTOM_of_str_2 = Rec.Substring(57, 64 - 57).Trim    ' SUBSTR$(REC,59,65)
@@ -763,7 +764,7 @@ Module DENSITY
         ' Otherwise the file is closed and read again from the top as fixed-width, which runs
         ' INIT_arrays a second time. The unit letter written after the marker is not read back
         ' here.
-        If Rec.Substring(0, 7) <> "ZALRITO" Then
+        If Not Rec.StartsWith("ZALRITO") Then
             FileClose(FileNum)
             Call ReadFile_Old(FName)
         Else
@@ -771,7 +772,8 @@ Module DENSITY
             Do Until EOF(FileNum) = True
 
                 Rec = LineInput(FileNum)
-                Rectype = Rec.Substring(0, 1 - 0) ' SUBSTR$(REC,01,01))
+                ' A blank line reads as a blank type and is skipped.
+                Rectype = Rec.PadRight(1).Substring(0, 1 - 0) ' SUBSTR$(REC,01,01))
                 Rectype = Rectype.ToUpper()
                 Select Case Rectype
 
@@ -946,7 +948,7 @@ Module DENSITY
 error_exit:
                     inputline = inputline + "             "
                     ' The card is dropped when columns 4 to 8 are blank. This happens when the
-                    ' first station is not numeric and Format_Number returns only spaces.
+                    ' first station is not numeric and Format_Number returns spaces up to its "+".
                     If inputline.Substring(3, 8 - 3).Trim = "" Then GoTo skip_it
                     PrintLine(FileNum, inputline.Trim)
 skip_it:
@@ -960,8 +962,10 @@ skip_it:
 
     ''' <summary>
     ''' Formats a numeric string with a .NET custom format and right-aligns it to Pad characters;
-    ''' Pad 0 leaves it unpadded. Non-numeric or blank input gives Pad spaces, so fixed columns keep
-    ''' their width. For example, ("12.346", "0.00", 7) gives "  12.35".
+    ''' Pad 0 leaves it unpadded. Non-numeric or blank input gives only the format's other
+    ''' characters, such as a closing "|", so fixed columns keep their width and delimited fields
+    ''' their separators. For example, ("12.346", "0.00", 7) gives "  12.35" and ("", "0.00|", 7)
+    ''' gives "      |".
     ''' </summary>
     Function Format_Number(ByVal Num_Passed As String, ByVal nFmt As String, ByVal Pad As Integer) As String
 
@@ -969,7 +973,7 @@ skip_it:
         Dim Ret_Num As String
 
         If Not IsNumeric(Num_Passed.Trim) Then
-            Ret_Num = ""
+            Ret_Num = nFmt.Replace("0", "").Replace(".", "")
 
         ElseIf Num_Passed.Trim = "" Then
             Ret_Num = " "

@@ -13,12 +13,13 @@ Partial Friend Class form1
 
         On Error Resume Next
         With My.Computer.FileSystem
-            ' On Error Resume Next stays in force for the rest of this handler, so any failing
-            ' step below is skipped and the build carries on with the next statement.
+            ' A plot file that cannot be deleted is skipped.
             For Each Datta In .GetFiles(My.Application.Info.DirectoryPath, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.ipf")
                 IO.File.Delete(Datta)
             Next Datta
         End With
+        ' Any later failure, such as a start page that is no number, ends the build with a message.
+        On Error GoTo Build_Failed
 
         ' The record on screen is saved into Drainage_Recs first, so unsaved edits appear in the
         ' plot list and in the recovery file.
@@ -105,7 +106,9 @@ Partial Friend Class form1
         Next IPF_File_no
 
         Plot_Select.ShowDialog()
-
+        Exit Sub
+Build_Failed:
+        MyResult = MessageBox.Show("Plots not prepared: " & Err.Description, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
     End Sub
 
     Private Sub SpinDown2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SpinDown2.Click
@@ -256,6 +259,7 @@ Partial Friend Class form1
         ' entry "Any", which the size handlers never copy into Psize.
         If PTYPE.SelectedIndex = 0 Or PTYPE.SelectedIndex = 1 Or PTYPE.SelectedIndex = 2 Then
             no_of_pipe_sizes = Pipe_Count_Cmp
+            Ptindex = 1
             If PTYPE.SelectedIndex = 2 Then
                 Ptindex = 2
                 no_of_pipe_sizes = Pipe_Count_Ecp
@@ -436,8 +440,9 @@ Partial Friend Class form1
                 Ptindex = 1
                 no_of_pipe_sizes = Pipe_Count_Rcp
             End If
+            ' A size that is no number is not in the table.
+            If Not IsNumeric(Psize.Text) Then Exit Function
             For pipe_index = 1 To no_of_pipe_sizes
-                ' A non-numeric Psize makes this conversion throw.
                 If CType(Psize.Text, Double) = pipe_diameter(pipe_index, Ptindex) Then
                     Verify_Psize = pipe_index
                     Exit For
@@ -723,9 +728,11 @@ Partial Friend Class form1
     End Sub
     Private Sub s2_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles s2.Leave
         Dim i As Integer
+        If s2.Text.Trim = "" Then Exit Sub
         For i = 1 To 250
-            ' Matches the first record holding this structure number at either end, the current
-            ' record included as last saved; its elevations fill structure 2 here.
+            If i = Drainage_Rec_Pos Then Continue For
+            ' Matches the first other record holding this structure number at either end; its
+            ' elevations fill structure 2 here.
             If s2.Text.Trim = Drainage_Recs(i).Str_no_1.Trim Then
                 Tos2.Text = Drainage_Recs(i).Top_of_str_1.Trim
                 Fos2.Text = Drainage_Recs(i).Fl_of_str_1.Trim
@@ -742,9 +749,10 @@ Partial Friend Class form1
     End Sub
     Private Sub s1_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles s1.Leave
         Dim i As Integer
+        If s1.Text.Trim = "" Then Exit Sub
         For i = 1 To 250
-            ' The same lookup for structure 1; a blank s1 matches the first record whose structure
-            ' number is also blank.
+            If i = Drainage_Rec_Pos Then Continue For
+            ' The same lookup for structure 1; a blank s1 looks up nothing.
             If s1.Text.Trim = Drainage_Recs(i).Str_no_1.Trim Then
                 Tos1.Text = Drainage_Recs(i).Top_of_str_1.Trim
                 Fos1.Text = Drainage_Recs(i).Fl_of_str_1.Trim

@@ -39,6 +39,11 @@ Public Class DrainageTests
         Assert.Equal("1", DENSITY.Drainage_Recs(1).Pipe_type)
         Assert.Equal("", drainage.Project1.Text)
         Click(drainage.SpinDown1)
+        ' Passing through the structure number again keeps an edited elevation.
+        drainage.Fos1.Text = "101"
+        drainage.s1.Focus()
+        drainage.Fos1.Focus()
+        Assert.Equal("101.00", drainage.Fos1.Text)
         File.Delete("Recovery.rcv")
         drainage.Mnu_Return.PerformClick()
         Assert.True(drainage.IsDisposed)
@@ -72,11 +77,15 @@ Public Class DrainageTests
         Assert.Equal(CInt(DENSITY.Pipe_Count_Ecp), drainage.Combo1.Items.Count)
         drainage.Combo1.SelectedIndex = 3
         Assert.Equal("24", drainage.Psize.Text.Trim)
+        drainage.PTYPE.SelectedIndex = 1
+        Assert.Equal(Str(DENSITY.pipe_diameter(2, 1)), drainage.Combo1.Items(1))
         drainage.PTYPE.SelectedIndex = 4
         Assert.Equal("Any", drainage.Combo1.Text)
         drainage.PTYPE.SelectedIndex = 0
         Type(drainage, "12345678901", "24", "S1", "100")
         drainage.Psize.Text = "25"
+        Answering(Sub() Click(drainage.SpinUp1), "OK")
+        drainage.Psize.Text = "2x"
         Answering(Sub() Click(drainage.SpinUp1), "OK")
         Assert.Equal(1S, DENSITY.Drainage_Rec_Pos)
         Assert.Equal("", DENSITY.Drainage_Recs(1).Proj1)
@@ -110,6 +119,9 @@ Public Class DrainageTests
         Type(drainage, "12345678901", "24", "S1", "100")
         Click(drainage.SpinUp1)
         Type(drainage, "12345678902", "24", "S2", "90")
+        ' A start page that is no number ends the build with a message.
+        Answering(Sub() drainage.Mnu_Build_Ipf_Files.PerformClick(), "Select All", "Continue", "x|OK", "OK")
+        Assert.Equal("", DENSITY.Selected_Plot_Files(1).IPF_Fname)
         Answering(Sub() drainage.Mnu_Build_Ipf_Files.PerformClick(),
                   "Continue", "OK", "Select All", "Continue", "5|OK", "Start Display at Selected Item", "Next Sheet", "Return", "Return")
         Assert.True(File.Exists(Path.Combine(DENSITY.TmpPath, "DRAIN002.ipf")))

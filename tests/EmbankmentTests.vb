@@ -132,6 +132,8 @@ Public Class EmbankmentTests
         SecondStation(embankment, "13", "101", "99")
         Click(embankment.SpinNextRec)
         SecondStation(embankment, "14", "102", "100")
+        Answering(Sub() embankment.Mnu_Build_Ipf_Files.PerformClick(), "Select All", "Continue", "x|OK", "OK")
+        Assert.Equal("", DENSITY.Selected_Plot_Files(1).IPF_Fname)
         Answering(Sub() embankment.Mnu_Build_Ipf_Files.PerformClick(), "Select All", "Continue", "3|OK", "Return")
         Assert.True(File.Exists(Path.Combine(DENSITY.TmpPath, "EMB01002.ipf")))
         Assert.Equal("EMB01001.ipf", DENSITY.Selected_Plot_Files(1).IPF_Fname)

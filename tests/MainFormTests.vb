@@ -63,6 +63,8 @@ Public Class MainFormTests
         DENSITY.File_Saved = True
         Answering(Sub() main.Cmd_Open_File.PerformClick(), name & "|Open")
         Assert.Equal("open_test.DLE", main.Label1.Text)
+        ' Cancelling a second Open keeps the records read.
+        Answering(Sub() main.Cmd_Open_File.PerformClick(), "No", "Cancel")
         Assert.Equal("S2", DENSITY.Drainage_Recs(1).Str_no_2)
         Assert.Equal("", DENSITY.Drainage_Recs(1).Top_of_str_2)
         Assert.Equal("First pipe", DENSITY.Drainage_Recs(1).Remarks)
@@ -78,7 +80,7 @@ Public Class MainFormTests
         Dim main = Program.Start()
         DENSITY.INIT_arrays()
         DENSITY.Drainage_Recs(1) = New DENSITY.density_record With {.Proj1 = "12345678901", .Str_no_1 = "S1", .Top_of_str_1 = "105", .Fl_of_str_1 = "100",
-            .BOTTOM_of_str_1 = "99.25", .Str_no_2 = "S2", .Top_of_str_2 = "106", .Fl_of_str_2 = "101", .BOTTOM_of_str_2 = "100.25",
+            .BOTTOM_of_str_1 = "99.25", .Str_no_2 = "S2", .Top_of_str_2 = "1006.25", .Fl_of_str_2 = "101", .BOTTOM_of_str_2 = "100.25",
             .Length_str = "50", .Pipe_size = "24", .Pipe_type = "3", .Remarks = "Old pipe"}
         DENSITY.REC002(1).Proj1 = "12345678901"
         DENSITY.REC002(1).Location = "SR 5 LT"
@@ -92,6 +94,7 @@ Public Class MainFormTests
         DENSITY.File_Saved = True
         Answering(Sub() main.Cmd_Open_File.PerformClick(), name & "|Open")
         Assert.Equal("old_test.DLE", main.Label1.Text)
+        Assert.Equal("S2", DENSITY.Drainage_Recs(1).Str_no_2)
         Assert.Equal("100.25", DENSITY.Drainage_Recs(1).BOTTOM_of_str_2)
         Assert.Equal("3", DENSITY.Drainage_Recs(1).Pipe_type)
         Assert.Equal("Old pipe", DENSITY.Drainage_Recs(1).Remarks)
@@ -109,6 +112,7 @@ Public Class MainFormTests
         Answering(Sub() main.Cmd_Save_File.PerformClick(), "OK")
         Assert.False(DENSITY.File_Saved)
         DENSITY.Drainage_Recs(1).Proj1 = "12345678901"
+        DENSITY.Drainage_Recs(1).Top_of_str_1 = "none"
         DENSITY.Drainage_Recs(1).Fl_of_str_1 = "100"
         DENSITY.Drainage_Recs(1).Pipe_type = "1"
         DENSITY.REC002(1).Proj1 = "12345678901"
@@ -117,6 +121,7 @@ Public Class MainFormTests
             DENSITY.Recline(1, 1, card) = New DENSITY.embank_line_record With {.P1_sta = "12", .P1_plus = "00", .P1_elevation = "99", .P2_sta = "12", .P2_plus = "50", .P2_elevation = "98.5",
                 .P3_sta = "", .P4_sta = "", .P5_sta = "", .P6_sta = ""}
         Next
+        DENSITY.Recline(1, 1, 1).P1_plus = ""
         Dim name = Path.Combine(Path.GetTempPath(), "saved_test.DLE")
         File.Delete(name)
         Answering(Sub() main.Cmd_SaveAs_File.PerformClick(), name & "|Save")
@@ -126,6 +131,7 @@ Public Class MainFormTests
         main.Cmd_Save_File.PerformClick()
         DENSITY.ReadFile_Delim(name)
         Assert.Equal("101.00", DENSITY.Drainage_Recs(1).Fl_of_str_1)
+        Assert.Equal("", DENSITY.Recline(1, 1, 1).P1_plus)
         Assert.Equal("SHBS", DENSITY.REC002(1).Pad1lbl)
         Assert.Equal("98.500", DENSITY.Recline(1, 1, 2).P2_elevation)
     End Sub
