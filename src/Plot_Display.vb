@@ -37,7 +37,6 @@ Friend Class Plot_Display
 		Call Plot_Print.Read_Ipf_File(Plot_Print.Ipf_Name, Plot_Print.gr, Me.ClientSize.Width, Me.ClientSize.Height)
 	End Sub
 	Public Sub Mnu_Exit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Mnu_Exit.Click
-		Plot_Print.gr.Dispose()
 		' This tells the caller the viewer was left with Return; Next and Prev clear it.
 		Plot_Print.Sel_Sheet_Cancel = True 
 		Me.Close()
