@@ -136,7 +136,7 @@ Build_Failed:
             Surface_Thickness.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Surfthk.Trim
             BaseThickness.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Basethk.Trim
             SubgradeThickness.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).SUBGthk.Trim
-            Location_Renamed.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Location.Trim
+            Location1.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Location.Trim
             Pad1Label.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Pad1lbl.Trim
             Pad2Label.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Pad2lbl.Trim
             Pad3Label.Text = DENSITY.REC002(DENSITY.Rec002_count - 1).Pad3lbl.Trim
@@ -239,7 +239,7 @@ Build_Failed:
 		Surface_Thickness.Text = DENSITY.REC002(Index).Surfthk.Trim
 		BaseThickness.Text = DENSITY.REC002(Index).Basethk.Trim
 		SubgradeThickness.Text = DENSITY.REC002(Index).SUBGthk.Trim
-		Location_Renamed.Text = DENSITY.REC002(Index).Location.Trim
+		Location1.Text = DENSITY.REC002(Index).Location.Trim
 		Pad1Label.Text = DENSITY.REC002(Index).Pad1lbl.Trim
 		Pad1Thickness.Text = DENSITY.REC002(Index).Pad1thk.Trim
 		Pad2Label.Text = DENSITY.REC002(Index).Pad2lbl.Trim

@@ -62,7 +62,7 @@ Partial Class Form2
         Me.Pad3Label = New System.Windows.Forms.TextBox()
         Me.Pad2Label = New System.Windows.Forms.TextBox()
         Me.Pad1Label = New System.Windows.Forms.TextBox()
-        Me.Location_Renamed = New System.Windows.Forms.TextBox()
+        Me.Location1 = New System.Windows.Forms.TextBox()
         Me.Project1 = New System.Windows.Forms.TextBox()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.Label23 = New System.Windows.Forms.Label()
@@ -106,7 +106,7 @@ Partial Class Form2
         Me.Sta4Label = New System.Windows.Forms.Label()
         Me.Label1_3 = New System.Windows.Forms.Label()
         Me.Sta3Label = New System.Windows.Forms.Label()
-        Me._Label2_1 = New System.Windows.Forms.Label()
+        Me.Label2_1 = New System.Windows.Forms.Label()
         Me.Surface_Thickness = New FarPoint.Win.Input.FpDouble()
         Me.BaseThickness = New FarPoint.Win.Input.FpDouble()
         Me.SubgradeThickness = New FarPoint.Win.Input.FpDouble()
@@ -386,20 +386,20 @@ Partial Class Form2
         Me.Pad1Label.Size = New System.Drawing.Size(75, 22)
         Me.Pad1Label.TabIndex = 6
         '
-        'Location_Renamed
+        'Location1
         '
-        Me.Location_Renamed.AcceptsReturn = True
-        Me.Location_Renamed.BackColor = System.Drawing.SystemColors.Window
-        Me.Location_Renamed.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Location_Renamed.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.Location_Renamed.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Location_Renamed.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Location_Renamed.Location = New System.Drawing.Point(364, 129)
-        Me.Location_Renamed.MaxLength = 25
-        Me.Location_Renamed.Name = "Location_Renamed"
-        Me.Location_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Location_Renamed.Size = New System.Drawing.Size(330, 22)
-        Me.Location_Renamed.TabIndex = 5
+        Me.Location1.AcceptsReturn = True
+        Me.Location1.BackColor = System.Drawing.SystemColors.Window
+        Me.Location1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Location1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Location1.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Location1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Location1.Location = New System.Drawing.Point(364, 129)
+        Me.Location1.MaxLength = 25
+        Me.Location1.Name = "Location1"
+        Me.Location1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Location1.Size = New System.Drawing.Size(330, 22)
+        Me.Location1.TabIndex = 5
         '
         'Project1
         '
@@ -999,19 +999,19 @@ Partial Class Form2
         Me.Sta3Label.Text = "Station 3"
         Me.Sta3Label.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
-        '_Label2_1
+        'Label2_1
         '
-        Me._Label2_1.BackColor = System.Drawing.SystemColors.Window
-        Me._Label2_1.Cursor = System.Windows.Forms.Cursors.Default
-        Me._Label2_1.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me._Label2_1.ForeColor = System.Drawing.SystemColors.WindowText
-        Me._Label2_1.Location = New System.Drawing.Point(190, 279)
-        Me._Label2_1.Name = "_Label2_1"
-        Me._Label2_1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me._Label2_1.Size = New System.Drawing.Size(98, 17)
-        Me._Label2_1.TabIndex = 38
-        Me._Label2_1.Text = "Station 1"
-        Me._Label2_1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.Label2_1.BackColor = System.Drawing.SystemColors.Window
+        Me.Label2_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label2_1.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2_1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Label2_1.Location = New System.Drawing.Point(190, 279)
+        Me.Label2_1.Name = "Label2_1"
+        Me.Label2_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label2_1.Size = New System.Drawing.Size(98, 17)
+        Me.Label2_1.TabIndex = 38
+        Me.Label2_1.Text = "Station 1"
+        Me.Label2_1.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'Surface_Thickness
         '
@@ -1684,7 +1684,7 @@ Partial Class Form2
         Me.Controls.Add(Me.Pad3Label)
         Me.Controls.Add(Me.Pad2Label)
         Me.Controls.Add(Me.Pad1Label)
-        Me.Controls.Add(Me.Location_Renamed)
+        Me.Controls.Add(Me.Location1)
         Me.Controls.Add(Me.Project1)
         Me.Controls.Add(Me.Label24)
         Me.Controls.Add(Me.Label23)
@@ -1728,7 +1728,7 @@ Partial Class Form2
         Me.Controls.Add(Me.Sta4Label)
         Me.Controls.Add(Me.Label1_3)
         Me.Controls.Add(Me.Sta3Label)
-        Me.Controls.Add(Me._Label2_1)
+        Me.Controls.Add(Me.Label2_1)
         Me.Controls.Add(Me.MainMenu1)
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -175,7 +175,7 @@ Partial Friend Class Form2
 
     Private Sub Project1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Project1.KeyDown
         ' The Enter order is set by these KeyDown handlers, not by TabIndex. It runs Project1,
-        ' Surface_Thickness, BaseThickness, SubgradeThickness, Location_Renamed, then the pads as
+        ' Surface_Thickness, BaseThickness, SubgradeThickness, Location1, then the pads as
         ' label then thickness, then UnderCut, then Station, Plus, Proposed and Ground for each of
         ' the six rows. To insert or reorder a field, change the target in the previous field's
         ' KeyDown. Tab still follows the designer's TabIndex, which this chain does not change.
@@ -216,9 +216,9 @@ Partial Friend Class Form2
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
 
-            ' Location_Renamed sits between the layer thicknesses and the pad group in the Enter
+            ' Location1 sits between the layer thicknesses and the pad group in the Enter
             ' order.
-            Location_Renamed.Focus()
+            Location1.Focus()
         End If
 
     End Sub
@@ -227,14 +227,14 @@ Partial Friend Class Form2
     End Sub
 
 
-    Private Sub Location_Renamed_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Location_Renamed.KeyDown
+    Private Sub Location1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Location1.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
             Pad1Label.Focus()
         End If
     End Sub
-    Private Sub Location_Renamed_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Location_Renamed.LostFocus
-        Location_Renamed.BackColor = Color.White
+    Private Sub Location1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Location1.LostFocus
+        Location1.BackColor = Color.White
     End Sub
 
 

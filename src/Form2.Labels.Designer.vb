@@ -44,6 +44,6 @@ Partial Friend Class Form2
 	Public WithEvents Sta4Label As System.Windows.Forms.Label
 	Public WithEvents Label1_3 As System.Windows.Forms.Label
 	Public WithEvents Sta3Label As System.Windows.Forms.Label
-	Public WithEvents _Label2_1 As System.Windows.Forms.Label
+	Public WithEvents Label2_1 As System.Windows.Forms.Label
 #End Region
 End Class

@@ -211,7 +211,7 @@ Partial Friend Class Form2
         REC002(Index).Basethk = BaseThickness.Text.Trim
         REC002(Index).SUBGthk = SubgradeThickness.Text.Trim
         ' Unlike the other header fields, Location is stored without trimming.
-        REC002(Index).Location = Location_Renamed.Text
+        REC002(Index).Location = Location1.Text
         REC002(Index).Pad1lbl = Pad1Label.Text.Trim
         REC002(Index).Pad1thk = Pad1Thickness.Text.Trim
         REC002(Index).Pad2lbl = Pad2Label.Text.Trim
@@ -343,9 +343,9 @@ Partial Friend Class Form2
         LongTip.Text = "Enter the Subgrade thickness (1.00 for unstabilized; see typical section for stabilized)."
         SubgradeThickness.BackColor = Color.LightCyan
     End Sub
-    Private Sub Location_Renamed_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Location_Renamed.GotFocus
+    Private Sub Location1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Location1.GotFocus
         LongTip.Text = "Enter a descriptive comment up to 26 characters. Include the Road Number and side of roadway."
-        Location_Renamed.BackColor = Color.LightCyan
+        Location1.BackColor = Color.LightCyan
     End Sub
     Private Sub Pad1Label_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pad1Label.GotFocus
         LongTip.Text = "Enter a Pad label for bar up to 4 characters. Examples include SHBS (Shoulder Base), SHSG (Shoulder Subgrade), etc."

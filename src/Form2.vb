@@ -36,7 +36,7 @@ Partial Friend Class Form2
     Public WithEvents Pad3Label As System.Windows.Forms.TextBox
     Public WithEvents Pad2Label As System.Windows.Forms.TextBox
     Public WithEvents Pad1Label As System.Windows.Forms.TextBox
-    Public WithEvents Location_Renamed As System.Windows.Forms.TextBox
+    Public WithEvents Location1 As System.Windows.Forms.TextBox
     Friend WithEvents Plus1 As FarPoint.Win.Input.FpInteger
     Friend WithEvents Plus2 As FarPoint.Win.Input.FpInteger
     Friend WithEvents Plus3 As FarPoint.Win.Input.FpInteger

@@ -30,7 +30,7 @@ Partial Friend Class Plot_Display
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.MainMenu1 = New System.Windows.Forms.MenuStrip()
         Me.Mnu_Help = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Mun_Reset = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Mnu_Reset = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_Print = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_Print_Current = New System.Windows.Forms.ToolStripMenuItem()
         Me.Mnu_Print_All = New System.Windows.Forms.ToolStripMenuItem()
@@ -44,7 +44,7 @@ Partial Friend Class Plot_Display
         '
         'MainMenu1
         '
-        Me.MainMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mnu_Help, Me.Mun_Reset, Me.Mnu_Print, Me.Mnu_Prev, Me.Mnu_Next, Me.Mnu_Exit})
+        Me.MainMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mnu_Help, Me.Mnu_Reset, Me.Mnu_Print, Me.Mnu_Prev, Me.Mnu_Next, Me.Mnu_Exit})
         Me.MainMenu1.Location = New System.Drawing.Point(0, 0)
         Me.MainMenu1.Name = "MainMenu1"
         Me.MainMenu1.Size = New System.Drawing.Size(493, 24)
@@ -56,12 +56,12 @@ Partial Friend Class Plot_Display
         Me.Mnu_Help.Size = New System.Drawing.Size(44, 20)
         Me.Mnu_Help.Text = "Help"
         '
-        'Mun_Reset
+        'Mnu_Reset
         '
-        Me.Mun_Reset.Name = "Mun_Reset"
-        Me.Mun_Reset.Size = New System.Drawing.Size(47, 20)
-        Me.Mun_Reset.Text = "Reset"
-        Me.Mun_Reset.Visible = False
+        Me.Mnu_Reset.Name = "Mnu_Reset"
+        Me.Mnu_Reset.Size = New System.Drawing.Size(47, 20)
+        Me.Mnu_Reset.Text = "Reset"
+        Me.Mnu_Reset.Visible = False
         '
         'Mnu_Print
         '
@@ -143,7 +143,7 @@ Partial Friend Class Plot_Display
         Me.PerformLayout()
 
     End Sub
-    Public WithEvents Mun_Reset As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Mnu_Reset As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_Print As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_Print_Current As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Mnu_Print_All As System.Windows.Forms.ToolStripMenuItem

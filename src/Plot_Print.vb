@@ -15,8 +15,8 @@ Module Plot_Print
     End Structure
 
     Structure LimType
-        Dim Left_Renamed As Double
-        Dim Right_Renamed As Double
+        Dim Left As Double
+        Dim Right As Double
     End Structure
 
     Public Sta_Data(12) As StaDataType
@@ -49,7 +49,7 @@ Module Plot_Print
     Public Sheet_MaxY As Double
     Public Sheet_Scale_Hor As Double
     Public Sheet_Scale_Ver As Double
-    Public Sheet_Data_Type_Renamed As Short
+    Public Sheet_Data_Type As Short
     Public Eng_Met_Flag As String
 
     Public Current_Color As Integer
@@ -137,7 +137,7 @@ Module Plot_Print
                 Y2 = Convert.ToSingle(Rec(4))
                 Eng_Met_Flag = Rec(5).Trim
                 If Eng_Met_Flag <> "M" Then Eng_Met_Flag = "E"
-                Sheet_Data_Type_Renamed = Convert.ToInt16(Rec(6))
+                Sheet_Data_Type = Convert.ToInt16(Rec(6))
                 If Prt_Plot_Flag = True Then
                     Plot_Setup(ClientSize_Width, ClientSize_Height)
                     X = (ClientSize_Width / 100) * Sheet_Factor

@@ -45,8 +45,8 @@ Partial Class form1
 	Public WithEvents Label6 As System.Windows.Forms.Label
 	Public WithEvents Label9 As System.Windows.Forms.Label
 	Public WithEvents Label8 As System.Windows.Forms.Label
-	Public WithEvents label7 As System.Windows.Forms.Label
-	Public WithEvents labell As System.Windows.Forms.Label
+	Public WithEvents Label7 As System.Windows.Forms.Label
+	Public WithEvents Label11 As System.Windows.Forms.Label
 	Public WithEvents Label3 As System.Windows.Forms.Label
 	Public WithEvents Label2 As System.Windows.Forms.Label
 	Public WithEvents Label1 As System.Windows.Forms.Label
@@ -89,8 +89,8 @@ Me.Label12 = New System.Windows.Forms.Label
 Me.Label6 = New System.Windows.Forms.Label
 Me.Label9 = New System.Windows.Forms.Label
 Me.Label8 = New System.Windows.Forms.Label
-Me.label7 = New System.Windows.Forms.Label
-Me.labell = New System.Windows.Forms.Label
+Me.Label7 = New System.Windows.Forms.Label
+Me.Label11 = New System.Windows.Forms.Label
 Me.Label3 = New System.Windows.Forms.Label
 Me.Label2 = New System.Windows.Forms.Label
 Me.Label1 = New System.Windows.Forms.Label
@@ -468,35 +468,35 @@ Me.Label8.TabIndex = 25
 Me.Label8.Text = "Pipe Type"
 Me.Label8.TextAlign = System.Drawing.ContentAlignment.TopCenter
 '
-'label7
+'Label7
 '
-Me.label7.BackColor = System.Drawing.SystemColors.Window
-Me.label7.Cursor = System.Windows.Forms.Cursors.Default
-Me.label7.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-Me.label7.ForeColor = System.Drawing.SystemColors.WindowText
-Me.label7.Location = New System.Drawing.Point(551, 121)
-Me.label7.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-Me.label7.Name = "label7"
-Me.label7.RightToLeft = System.Windows.Forms.RightToLeft.No
-Me.label7.Size = New System.Drawing.Size(78, 21)
-Me.label7.TabIndex = 24
-Me.label7.Text = "Pipe Size"
-Me.label7.TextAlign = System.Drawing.ContentAlignment.TopCenter
+Me.Label7.BackColor = System.Drawing.SystemColors.Window
+Me.Label7.Cursor = System.Windows.Forms.Cursors.Default
+Me.Label7.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+Me.Label7.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Label7.Location = New System.Drawing.Point(551, 121)
+Me.Label7.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+Me.Label7.Name = "Label7"
+Me.Label7.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Label7.Size = New System.Drawing.Size(78, 21)
+Me.Label7.TabIndex = 24
+Me.Label7.Text = "Pipe Size"
+Me.Label7.TextAlign = System.Drawing.ContentAlignment.TopCenter
 '
-'labell
+'Label11
 '
-Me.labell.BackColor = System.Drawing.SystemColors.Window
-Me.labell.Cursor = System.Windows.Forms.Cursors.Default
-Me.labell.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-Me.labell.ForeColor = System.Drawing.SystemColors.WindowText
-Me.labell.Location = New System.Drawing.Point(11, 124)
-Me.labell.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-Me.labell.Name = "labell"
-Me.labell.RightToLeft = System.Windows.Forms.RightToLeft.No
-Me.labell.Size = New System.Drawing.Size(95, 26)
-Me.labell.TabIndex = 23
-Me.labell.Text = "Length"
-Me.labell.TextAlign = System.Drawing.ContentAlignment.TopCenter
+Me.Label11.BackColor = System.Drawing.SystemColors.Window
+Me.Label11.Cursor = System.Windows.Forms.Cursors.Default
+Me.Label11.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+Me.Label11.ForeColor = System.Drawing.SystemColors.WindowText
+Me.Label11.Location = New System.Drawing.Point(11, 124)
+Me.Label11.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+Me.Label11.Name = "Label11"
+Me.Label11.RightToLeft = System.Windows.Forms.RightToLeft.No
+Me.Label11.Size = New System.Drawing.Size(95, 26)
+Me.Label11.TabIndex = 23
+Me.Label11.Text = "Length"
+Me.Label11.TextAlign = System.Drawing.ContentAlignment.TopCenter
 '
 'Label3
 '
@@ -797,8 +797,8 @@ Me.Controls.Add(Me.Label12)
 Me.Controls.Add(Me.Label6)
 Me.Controls.Add(Me.Label9)
 Me.Controls.Add(Me.Label8)
-Me.Controls.Add(Me.label7)
-Me.Controls.Add(Me.labell)
+Me.Controls.Add(Me.Label7)
+Me.Controls.Add(Me.Label11)
 Me.Controls.Add(Me.Label3)
 Me.Controls.Add(Me.Label2)
 Me.Controls.Add(Me.Label1)

@@ -6,7 +6,7 @@ Partial Friend Class form1
     Dim MyResult As DialogResult
     Public Sub Mnu_Build_Ipf_Files_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Mnu_Build_Ipf_Files.Click
 
-        Dim temp_string, Datta As String
+        Dim temp_string, foundFile As String
         Dim Selected_no, Start_Rec_no, IPF_File_no As Short
         Dim File_line_no As Integer
         cancel_build = 0
@@ -14,9 +14,9 @@ Partial Friend Class form1
         On Error Resume Next
         With My.Computer.FileSystem
             ' A plot file that cannot be deleted is skipped.
-            For Each Datta In .GetFiles(My.Application.Info.DirectoryPath, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.ipf")
-                IO.File.Delete(Datta)
-            Next Datta
+            For Each foundFile In .GetFiles(My.Application.Info.DirectoryPath, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.ipf")
+                IO.File.Delete(foundFile)
+            Next foundFile
         End With
         ' Any later failure, such as a start page that is no number, ends the build with a message.
         On Error GoTo Build_Failed

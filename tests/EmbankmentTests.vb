@@ -16,7 +16,7 @@ Public Class EmbankmentTests
 
     Private Shared Sub Header(ByVal embankment As Form2, ByVal project As String, ByVal location As String)
         embankment.Project1.Text = project
-        embankment.Location_Renamed.Text = location
+        embankment.Location1.Text = location
         embankment.Surface_Thickness.Text = "0.125"
     End Sub
 
@@ -90,15 +90,15 @@ Public Class EmbankmentTests
         Header(embankment, "12345678901", "SR 5 LT")
         Click(embankment.Cmd_Copy_Prev)
         Assert.Equal("12345678901", embankment.Project1.Text)
-        Assert.Equal("SR 5 LT", embankment.Location_Renamed.Text)
+        Assert.Equal("SR 5 LT", embankment.Location1.Text)
         SecondStation(embankment, "12", "100", "99")
         Click(embankment.SpinNextRec)
         SecondStation(embankment, "13", "101", "98")
         Click(embankment.SpinNextHeader)
         Click(embankment.Cmd_Copy_Prev)
         Assert.Equal("12345678901", embankment.Project1.Text)
-        Assert.Equal("SR 5 LT", embankment.Location_Renamed.Text)
-        embankment.Location_Renamed.Text = "SR 5 RT"
+        Assert.Equal("SR 5 LT", embankment.Location1.Text)
+        embankment.Location1.Text = "SR 5 RT"
         Click(embankment.SpinPrevHeader)
         Answering(Sub() embankment.Del_Embank_Rec.PerformClick(), "Yes")
         Assert.Equal("13", DENSITY.Recline(1, 1, 1).P2_sta)
@@ -106,7 +106,7 @@ Public Class EmbankmentTests
         Assert.Equal("SR 5 LT", DENSITY.REC002(1).Location)
         Answering(Sub() embankment.Del_Embank_Header.PerformClick(), "Yes")
         Assert.Equal("SR 5 RT", DENSITY.REC002(1).Location)
-        Assert.Equal("SR 5 RT", embankment.Location_Renamed.Text)
+        Assert.Equal("SR 5 RT", embankment.Location1.Text)
         embankment.Mnu_Return.PerformClick()
     End Sub
 
