@@ -38,7 +38,7 @@ Partial Friend Class Form2
 
         ' Both tables are filled from index 1 (counter and x are raised before use), so index 0
         ' always stays blank.
-        For x = 0 To 250
+        For x = 0 To DENSITY.Max_Drainage_Recs
             'initialize the array
             DENSITY.IPF_Files(x).IPF_Fname = ""
             DENSITY.IPF_Files(x).IPF_Desc = ""
@@ -60,11 +60,11 @@ Partial Friend Class Form2
         counter = 0
         line = 1
         ' A header with an empty project name is skipped with all of its lines.
-        For rec = 1 To 50
+        For rec = 1 To DENSITY.Max_Embankment_Recs
             If DENSITY.REC002(rec).Proj1.Trim <> "" Then
                 ' Scanning a header stops at the first line whose first two stations are blank, so
                 ' lines after such a gap are never listed.
-                For line = 1 To 250
+                For line = 1 To DENSITY.Max_Embankment_Lines_Recs
                     If DENSITY.Recline(rec, line, 1).P1_sta.Trim = "" And DENSITY.Recline(rec, line, 1).P2_sta.Trim = "" Then Exit For
 
                     ' Builds the "1st Sta | Remarks" text from the first point's station and plus,
@@ -98,7 +98,7 @@ Partial Friend Class Form2
         x = 0
         ' Selected_Plot_Files is packed from 1 in the order the entries appear in IPF_Files,
         ' whatever their position there.
-        For line = 1 To 250
+        For line = 1 To DENSITY.Max_Drainage_Recs
             'go thru the ipf array  and pick out all the checked files and call the ipf writing routine
             If DENSITY.IPF_Files(line).IPF_Selected = True Then
                 rec = DENSITY.IPF_Files(line).IPF_Rec
@@ -164,17 +164,17 @@ Build_Failed:
 
         ' Headers after the current one move down one slot together with all their lines, and slot
         ' 50 and its lines are then reset to the empty REC002a and Reclinea.
-        For Rec_num As Integer = DENSITY.Rec002_count + 1 To 50
+        For Rec_num As Integer = DENSITY.Rec002_count + 1 To DENSITY.Max_Embankment_Recs
 
             DENSITY.REC002(Rec_num - 1) = DENSITY.REC002(Rec_num)
-            For l As Integer = 1 To 250
+            For l As Integer = 1 To DENSITY.Max_Embankment_Lines_Recs
                 DENSITY.Recline(Rec_num - 1, l, 1) = DENSITY.Recline(Rec_num, l, 1)
                 DENSITY.Recline(Rec_num - 1, l, 2) = DENSITY.Recline(Rec_num, l, 2)
                 DENSITY.Recline(Rec_num, l, 1) = DENSITY.Reclinea(1, 1, 1)
                 DENSITY.Recline(Rec_num, l, 2) = DENSITY.Reclinea(1, 1, 1)
             Next l
         Next Rec_num
-        DENSITY.REC002(50) = DENSITY.REC002a
+        DENSITY.REC002(DENSITY.Max_Embankment_Recs) = DENSITY.REC002a
         populate_Screen(DENSITY.Rec002_count, DENSITY.Recline_count)
 
     End Sub
@@ -188,13 +188,13 @@ Build_Failed:
         If MyResult = IDNO Then Exit Sub
         ' Lines after the current one, within the current header only, move down one slot, and
         ' the last slot is emptied.
-        For Rec_num As Integer = DENSITY.Recline_count + 1 To 250
+        For Rec_num As Integer = DENSITY.Recline_count + 1 To DENSITY.Max_Embankment_Lines_Recs
 
             DENSITY.Recline(DENSITY.Rec002_count, Rec_num - 1, 1) = DENSITY.Recline(DENSITY.Rec002_count, Rec_num, 1)
             DENSITY.Recline(DENSITY.Rec002_count, Rec_num - 1, 2) = DENSITY.Recline(DENSITY.Rec002_count, Rec_num, 2)
         Next Rec_num
-        DENSITY.Recline(DENSITY.Rec002_count, 250, 1) = DENSITY.Reclinea(1, 1, 1)
-        DENSITY.Recline(DENSITY.Rec002_count, 250, 2) = DENSITY.Reclinea(1, 1, 1)
+        DENSITY.Recline(DENSITY.Rec002_count, DENSITY.Max_Embankment_Lines_Recs, 1) = DENSITY.Reclinea(1, 1, 1)
+        DENSITY.Recline(DENSITY.Rec002_count, DENSITY.Max_Embankment_Lines_Recs, 2) = DENSITY.Reclinea(1, 1, 1)
 
         populate_Screen(DENSITY.Rec002_count, DENSITY.Recline_count)
 

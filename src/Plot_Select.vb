@@ -117,7 +117,7 @@ Friend Class Plot_Select
         List1.Items.Clear()
         ' Only entries 1 to 250 are scanned. Entries with blank or whitespace-only descriptions
         ' are not listed.
-        For Index = 1 To 250
+        For Index = 1 To Max_Drainage_Recs
             If Selected_Plot_Files(Index).IPF_Desc.Trim <> "" Then
                 List1.Items.Add(Selected_Plot_Files(Index).IPF_Desc)
             End If

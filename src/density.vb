@@ -26,10 +26,6 @@ Module DENSITY
 	Public Plot_Select_Title As String
 	Public Help_TopicId As String
 	Public InputList_Title As String
-    ''' <summary>
-    ''' The array bounds below are written as literals (250, 50, 250), not as these constants, so
-    ''' changing a limit means changing both.
-    ''' </summary>
     Public Const Max_Drainage_Recs As Integer = 250
     Public Const Max_Embankment_Recs As Integer = 50
     Public Const Max_Embankment_Lines_Recs As Integer = 250
@@ -118,18 +114,18 @@ Module DENSITY
         Dim Undercut As String
     End Structure
 
-    Public Drainage_Recs(250) As density_record
+    Public Drainage_Recs(Max_Drainage_Recs) As density_record
     Public Drainage_Rec_Blank As density_record
     Public Drainage_Rec_Pos As Short
 
-    Public REC002(50) As embank_record
+    Public REC002(Max_Embankment_Recs) As embank_record
     Public REC002a As embank_record
 
     ''' <summary>
     ''' The indexes are embankment number, cross-section slot (Recline_count) and card number 1 or
     ''' 2.
     ''' </summary>
-    Public Recline(50, 250, 2) As embank_line_record
+    Public Recline(Max_Embankment_Recs, Max_Embankment_Lines_Recs, 2) As embank_line_record
     Public Reclinea(1, 1, 1) As embank_line_record
 
     Public Rec002_count As Short
@@ -305,7 +301,7 @@ Module DENSITY
 			REC002(I).Undercut = ""
 			
 			'       INITIALIZE EMBANKMENT LINE RECORDS
-			For J = 1 To 250
+			For J = 1 To Max_Embankment_Lines_Recs
 				For Z = 1 To 2
 					Recline(I, J, Z).Rectype = ""
 					Recline(I, J, Z).Card_no = 0
@@ -914,7 +910,7 @@ Module DENSITY
             If inputline.Substring(2, 7 - 2).Trim = "" Then GoTo 110 'SUBSTR$(INPUTLINE,03,07)) = "" THEN GOTO 110
             PrintLine(FileNum, inputline.Trim)
             '       WRITE EMBANKMENT LINE RECORD
-            For J = 1 To 250
+            For J = 1 To Max_Embankment_Lines_Recs
                 For Z = 1 To 2
                     If Recline(I, J, Z).P1_sta.Trim = "" And Recline(I, J, Z).P2_sta.Trim = "" Then GoTo skip_it
                     inputline = "L"
@@ -1007,7 +1003,7 @@ skip_it:
         PrintLine(FileNum, " | ")
 
         '       WRITE DRAINGE RECORDS
-        For I = 1 To 250
+        For I = 1 To Max_Drainage_Recs
             ' Drainage records must be packed from index 1. The first blank Proj1 ends the loop,
             ' so nothing after it is written.
             If Drainage_Recs(I).Proj1.Trim = "" Then Exit For
@@ -1114,7 +1110,7 @@ skip_it:
             If inputline.Substring(2, 7 - 2).Trim = "" Then GoTo 110 'SUBSTR$(INPUTLINE,03,07)) = ""
             PrintLine(FileNum, inputline.Trim)
             '       WRITE EMBANKMENT LINE RECORD
-            For J = 1 To 250
+            For J = 1 To Max_Embankment_Lines_Recs
                 For Z = 1 To 2
                     ' A card is skipped when both its first and second stations are blank.
                     If Recline(I, J, Z).P1_sta.Trim = "" And Recline(I, J, Z).P2_sta.Trim = "" Then GoTo skip_it

@@ -163,10 +163,10 @@ Build_Failed:
         ' Later records move up one place and slot 250 is blanked; the screen is not written back
         ' first, so edits to the deleted record are dropped and the following record is shown at
         ' the same position.
-        For i = Drainage_Rec_Pos + 1 To 250
+        For i = Drainage_Rec_Pos + 1 To Max_Drainage_Recs
             Drainage_Recs(i - 1) = Drainage_Recs(i)
         Next i
-        Drainage_Recs(250) = Drainage_Rec_Blank
+        Drainage_Recs(Max_Drainage_Recs) = Drainage_Rec_Blank
         populate_Screen(Drainage_Rec_Pos)
 
     End Sub
@@ -729,7 +729,7 @@ Build_Failed:
     Private Sub s2_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles s2.Leave
         Dim i As Integer
         If s2.Text.Trim = "" Then Exit Sub
-        For i = 1 To 250
+        For i = 1 To Max_Drainage_Recs
             If i = Drainage_Rec_Pos Then Continue For
             ' Matches the first other record holding this structure number at either end; its
             ' elevations fill structure 2 here.
@@ -750,7 +750,7 @@ Build_Failed:
     Private Sub s1_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles s1.Leave
         Dim i As Integer
         If s1.Text.Trim = "" Then Exit Sub
-        For i = 1 To 250
+        For i = 1 To Max_Drainage_Recs
             If i = Drainage_Rec_Pos Then Continue For
             ' The same lookup for structure 1; a blank s1 looks up nothing.
             If s1.Text.Trim = Drainage_Recs(i).Str_no_1.Trim Then

@@ -47,7 +47,7 @@ Friend Class inputlist
         ListBox1.Items.Clear()
         ' Only entries 1 to 250 are scanned, and entries with blank descriptions are left out of
         ' the list.
-        For iw = 1 To 250
+        For iw = 1 To Max_Drainage_Recs
             If IPF_Files(iw).IPF_Desc.Trim <> "" Then ListBox1.Items.Add(IPF_Files(iw).IPF_Desc)
         Next
     End Sub
