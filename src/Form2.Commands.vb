@@ -88,7 +88,7 @@ Partial Friend Class Form2
 
         InputList_Title = "1st Sta | Remarks"
         inputlist.ShowDialog()
-        If InputList_Cancel = "TRUE" Then Exit Sub
+        If InputList_Cancel = True Then Exit Sub
 
         ' An empty answer, including Cancel, ends the build before any file is written.
         s_temp = InputBox("Enter the starting Page Number or '0' for no page numbers", "Pages", Str(pagenum))

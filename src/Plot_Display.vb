@@ -133,8 +133,7 @@ Friend Class Plot_Display
         ' The handler goes on the shared document in DENSITY, and the caller must remove it after
         ' printing.
         AddHandler DENSITY.PrtPlotDoc.PrintPage, AddressOf Print_PrintPage
-        Dim PrtPlotDoc As System.Drawing.Printing.PrintDocument = DENSITY.PrtPlotDoc
-        Return PrtPlotDoc
+        Return DENSITY.PrtPlotDoc
     End Function
     Private Sub Print_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         If e.PageSettings.Landscape = True Then

@@ -97,18 +97,10 @@ Module Plot_Print
         Dim yw() As Single
         ReDim yw(600)
         Dim MyPen As New Pen(Color.Black, 0.0!)
-        Dim TextColor As Color
-        Dim FillColor As Color
-        Dim Text As String
         Dim LineString As String
         Dim Rec() As String
         Dim Ubnd As Integer
-        Dim ReportStr As String
-        Dim This_Pos As Integer
-        Dim Ctr As Integer
         Dim Y1, Y2, X1, X2 As Single
-        Dim Temp_String As String
-        Dim Font As Font
         ' The scale state is reset for every file. Only Plot_Setup, which runs for printed plots,
         ' can set it back to true.
         Sheet_Scale_Flag = False
@@ -244,7 +236,6 @@ Module Plot_Print
         Plot_RangeY = Sheet_MaxY - Sheet_MinY
 
         Sheet_Factor = 1.0#
-        Sheet_Factor = 1.0#
         ' At 100 pixels per sheet unit, the sheet is to scale if it fits: 1100 px holds 11 units.
         ' Otherwise it is still marked to scale if it fits at 150 px per unit, a strictly smaller
         ' range.
@@ -257,7 +248,6 @@ Module Plot_Print
     End Sub
     Public Sub Draw_Text(ByVal gr As Graphics)
         Dim Origwldw As Drawing2D.Matrix
-        Dim DevSymStr As String
         Dim DrawSymBrush As SolidBrush
         Dim DrawSymFont As Font
         Dim stringFormat As StringFormat
@@ -265,8 +255,6 @@ Module Plot_Print
         ' The world transform flips Y. Prepending a second flip keeps glyphs upright, which is why
         ' y is passed negated.
         gr.ScaleTransform(1, -1, Drawing2D.MatrixOrder.Prepend)
-        Symbol_Height = Symbol_Height
-        DevSymStr = Symbol_String
         DrawSymFont = New System.Drawing.Font("microsoft sans serif", Symbol_Height, FontStyle.Regular)
         DrawSymBrush = New System.Drawing.SolidBrush(Color.Black)
         stringFormat = New StringFormat()
@@ -276,13 +264,13 @@ Module Plot_Print
         If Symbol_Angle = 0 Then
             stringFormat.Alignment = StringAlignment.Near
             stringFormat.LineAlignment = StringAlignment.Near
-            gr.DrawString(DevSymStr, DrawSymFont, DrawSymBrush, Symbol_X, -Symbol_Y, stringFormat)
+            gr.DrawString(Symbol_String, DrawSymFont, DrawSymBrush, Symbol_X, -Symbol_Y, stringFormat)
         Else
             stringFormat.Alignment = StringAlignment.Near
             stringFormat.LineAlignment = StringAlignment.Near
             ' Vertical text is rotated 270 degrees with the X and Y arguments swapped.
             gr.RotateTransform(270)
-            gr.DrawString(DevSymStr, DrawSymFont, DrawSymBrush, Symbol_Y, Symbol_X, stringFormat)
+            gr.DrawString(Symbol_String, DrawSymFont, DrawSymBrush, Symbol_Y, Symbol_X, stringFormat)
             gr.RotateTransform(0)
         End If
         ' The sheet transform is restored so the following records draw unflipped.
@@ -291,14 +279,11 @@ Module Plot_Print
     End Sub
     Public Sub Draw_Text2(ByVal gr As Graphics)
         Dim Origwldw As Drawing2D.Matrix
-        Dim DevSymStr As String
         Dim DrawSymBrush As SolidBrush
         Dim DrawSymFont As Font
         Dim stringFormat As StringFormat
         Origwldw = gr.Transform
         gr.ScaleTransform(1, -1, Drawing2D.MatrixOrder.Prepend)
-        Symbol_Height = Symbol_Height
-        DevSymStr = Symbol_String
         DrawSymFont = New System.Drawing.Font("microsoft sans serif", Symbol_Height, FontStyle.Regular)
         DrawSymBrush = New System.Drawing.SolidBrush(Color.Black)
         stringFormat = New StringFormat()
@@ -309,12 +294,12 @@ Module Plot_Print
             ' This differs from Draw_Text in that horizontal labels are centred vertically on
             ' Symbol_Y instead of hanging below it.
             stringFormat.LineAlignment = StringAlignment.Center
-            gr.DrawString(DevSymStr, DrawSymFont, DrawSymBrush, Symbol_X, -Symbol_Y, stringFormat)
+            gr.DrawString(Symbol_String, DrawSymFont, DrawSymBrush, Symbol_X, -Symbol_Y, stringFormat)
         Else
             stringFormat.Alignment = StringAlignment.Near
             stringFormat.LineAlignment = StringAlignment.Near
             gr.RotateTransform(270)
-            gr.DrawString(DevSymStr, DrawSymFont, DrawSymBrush, Symbol_Y, Symbol_X, stringFormat)
+            gr.DrawString(Symbol_String, DrawSymFont, DrawSymBrush, Symbol_Y, Symbol_X, stringFormat)
             gr.RotateTransform(0)
         End If
         gr.Transform = Origwldw

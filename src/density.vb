@@ -612,14 +612,9 @@ Module DENSITY
 	End Sub
 	
 	Public Sub Read_Drainage_Delim(ByRef rcount As Short)
-        Dim srcstr As String
-        Dim rc As Integer
-        Dim i As Integer
         Dim aryStr() As String
 
-        srcstr = Rec
-        aryStr = srcstr.Split("|")
-        rc = aryStr.GetUpperBound(0)
+        aryStr = Rec.Split("|")
         ' Index 0 is the "D " type field, so the line needs at least 14 pieces. The writer's
         ' closing "|" adds an empty 15th piece, which is ignored.
         Drainage_Recs(rcount).Proj1 = aryStr(1).Trim
@@ -638,17 +633,9 @@ Module DENSITY
     End Sub
 
     Public Sub Read_Embank_Delim(ByRef rcount As Short)
-        Dim srcstr As String
-        Dim rc As Integer
-        Dim rc2 As Integer
-        Dim i As Integer
-        Dim j As Integer
         Dim aryStr(), aryStr2() As String
 
-        srcstr = Rec '"D | Plot 78'  1 CC Underdrain | CC/1 | 2 |  430+00.00 |  432+00.00 | 5 | 8 | | | | | | | |02 4 |"
-
-        aryStr = srcstr.Split("|")
-        rc = aryStr.GetUpperBound(0)
+        aryStr = Rec.Split("|")
         ' Index 0 is the "E " type field. Pieces past index 11, including the two empty ones the
         ' writer appends, are ignored.
         REC002(rcount).Proj1 = aryStr(1).Trim
@@ -660,19 +647,15 @@ Module DENSITY
         ' Each pad field is "label;thickness", and both parts are trimmed. A field without ";"
         ' throws on index 1.
         aryStr2 = aryStr(7).Split(";")
-        rc2 = aryStr2.GetUpperBound(0)
         REC002(rcount).Pad1lbl = aryStr2(0).Trim
         REC002(rcount).Pad1thk = aryStr2(1).Trim
         aryStr2 = aryStr(8).Split(";")
-        rc2 = aryStr2.GetUpperBound(0)
         REC002(rcount).Pad2lbl = aryStr2(0).Trim
         REC002(rcount).Pad2thk = aryStr2(1).Trim
         aryStr2 = aryStr(9).Split(";")
-        rc2 = aryStr2.GetUpperBound(0)
         REC002(rcount).Pad3lbl = aryStr2(0).Trim
         REC002(rcount).Pad3thk = aryStr2(1).Trim
         aryStr2 = aryStr(10).Split(";")
-        rc2 = aryStr2.GetUpperBound(0)
         REC002(rcount).Pad4lbl = aryStr2(0).Trim
         REC002(rcount).Pad4thk = aryStr2(1).Trim
         REC002(rcount).Undercut = aryStr(11).Trim
@@ -680,15 +663,11 @@ Module DENSITY
     End Sub
 
     Public Sub Read_Line_Delim(ByRef rcount As Short)
-        Dim srcstr As String
-        Dim rc, rc2 As Integer
-        Dim i As Integer
+        Dim rc As Integer
         Dim cardnum As Integer
         Dim aryStr(), aryStr2() As String
 
-        srcstr = Rec '"D | Plot 78'  1 CC Underdrain | CC/1 | 2 |  430+00.00 |  432+00.00 | 5 | 8 | | | | | | | |02 4 |"
-
-        aryStr = srcstr.Split("|")
+        aryStr = Rec.Split("|")
 
         rc = aryStr.GetUpperBound(0)
         cardnum = Convert.ToInt32(Convert.ToDecimal(aryStr(1)))
@@ -802,9 +781,7 @@ Module DENSITY
 	''' the line.
 	''' </summary>
 	Public Sub Write_Label(ByRef pstring As String, ByRef X As Double, ByRef Y As Double, ByRef fsize As Double, ByRef ANGLE As Double, ByRef outputline As String, ByRef filenum As Integer)
-		Dim tmpstring_length As String
 		' "SYMBOL |X.XX|Y.YY|S.SS|A.AA|LL|TEXT    |
-		outputline = ""
 		outputline = "SYMBOL  |"
 		outputline = outputline & (X).ToString("0.00|")
 		outputline = outputline & (Y).ToString("0.00|")
@@ -823,9 +800,7 @@ Module DENSITY
 	''' starts at column 10.
 	''' </summary>
 	Public Sub Write_Label2(ByRef pstring As String, ByRef X As Double, ByRef Y As Double, ByRef fsize As Double, ByRef ANGLE As Double, ByRef outputline As String, ByRef filenum As Integer)
-		Dim tmpstring_length As String
 		' "SYMBOL |X.XX|Y.YY|S.SS|A.AA|LL|TEXT    |
-		outputline = ""
 		outputline = "SYMBOL2 |"
 		outputline = outputline & (X).ToString("0.00|")
 		outputline = outputline & (Y).ToString("0.00|")
@@ -1223,12 +1198,10 @@ skip_it:
 	Public Sub Station_Split(ByVal ASta As String, ByRef Sta As String, ByRef Plus As String)
 		
 		Dim aryStr() As String
-		Dim rc As Integer
 		
 		' Splits "12+05" into "12" and "05". Input without "+" throws on index 1, and any text
 		' after a second "+" is ignored.
 		aryStr = ASta.Split("+")
-		rc = aryStr.GetUpperBound(0)
 		Sta = aryStr(0).Trim
 		Plus = aryStr(1).Trim
 	End Sub

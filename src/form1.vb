@@ -74,8 +74,8 @@ Partial Friend Class form1
         inputlist.ShowDialog()
 
         ' inputlist marks chosen entries through IPF_Selected and reports cancelling through
-        ' InputList_Cancel as the text "TRUE".
-        If InputList_Cancel = "TRUE" Then Exit Sub
+        ' InputList_Cancel.
+        If InputList_Cancel = True Then Exit Sub
 
         temp_string = InputBox("Enter the starting Page Number or '0' for no page numbers", "Pages", pagenum.ToString("0"))
         ' A blank answer, including a cancelled InputBox, ends the build; files deleted above stay
@@ -230,7 +230,7 @@ Build_Failed:
         pipe_type(4) = "PVC Pipe"
         pipe_type(5) = "Cast Iron Pipe"
         pipe_type(6) = "Box Culvert"
-        Label12.Text = CStr(1)
+        Label12.Text = "1"
         Dim i As Integer
         For i = 1 To 6
             PTYPE.Items.Add(pipe_type(i))
@@ -291,7 +291,7 @@ Build_Failed:
     Private Sub populate_Screen(ByRef Index As Short)
 
         Project1.Text = Drainage_Recs(Index).Proj1
-        If Drainage_Recs(Index).Proj1 = "" Then Psize.Text = CStr(-1)
+        If Drainage_Recs(Index).Proj1 = "" Then Psize.Text = "-1"
         remarks.Text = Drainage_Recs(Index).Remarks
         s1.Text = Drainage_Recs(Index).Str_no_1
         Tos1.Text = Drainage_Recs(Index).Top_of_str_1
@@ -677,7 +677,7 @@ Build_Failed:
             Psize.Focus()
             Exit Sub
         ElseIf psizeno > 0 Then
-            temp_double = temp_double - Get_Wall_Thickness(CStr(CType(Psize.Text.Trim, Decimal)), CType(PTYPE.SelectedIndex + 1, Short)) / sub_units
+            temp_double = temp_double - Get_Wall_Thickness(CStr(CType(Psize.Text.Trim, Decimal)), PTYPE.SelectedIndex + 1) / sub_units
         End If
         Bos1.Text = CStr(temp_double)
     End Sub
@@ -722,7 +722,7 @@ Build_Failed:
             Psize.Focus()
             Exit Sub
         ElseIf psizeno > 0 Then
-            tempd = tempd - Get_Wall_Thickness(CStr(CType(Psize.Text.Trim, Decimal)), CType(PTYPE.SelectedIndex + 1, Short)) / sub_units
+            tempd = tempd - Get_Wall_Thickness(CStr(CType(Psize.Text.Trim, Decimal)), PTYPE.SelectedIndex + 1) / sub_units
         End If
         Bos2.Text = CStr(tempd)
     End Sub

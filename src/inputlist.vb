@@ -42,7 +42,7 @@ Friend Class inputlist
 	Private Sub inputlist_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         centerform(Me) ' center form on screen
         Label1.Text = InputList_Title ' input list title
-        InputList_Cancel = "TRUE"
+        InputList_Cancel = True
 
         ListBox1.Items.Clear()
         ' Only entries 1 to 250 are scanned, and entries with blank descriptions are left out of
