@@ -73,7 +73,6 @@ Module Plot_Print
                ByVal gr_height As Integer, ByVal left_x As Single, _
                ByVal right_x As Single, ByVal top_y As Single, ByVal bottom_y As Single)
         gr.ResetTransform()
-        Dim ClipBounds As System.Drawing.RectangleF = gr.ClipBounds
         ' The y bound is passed as top_y = max and bottom_y = min, so this divisor is negative and
         ' larger sheet Y draws higher up. Equal bounds on either axis would divide by zero.
         gr.ScaleTransform(gr_width / (right_x - left_x), _

@@ -15,13 +15,13 @@ Friend Class Plot_Select
         ' Sel_This is the 1-based list position used to index Selected_Plot_Files. A value of -1
         ' means nothing is selected.
         Sel_This = -1   'Get the Index
-        For [Index] = 1 To List1.Items.Count
+        For Index = 1 To List1.Items.Count
             ' ListBox positions are 0-based, hence Index - 1.
-            If List1.GetSelected([Index] - 1) Then
-                Sel_This = [Index]
+            If List1.GetSelected(Index - 1) Then
+                Sel_This = Index
                 Exit For
             End If
-        Next [Index]
+        Next Index
 
         If Sel_This < 0 Then
             Exit Sub

@@ -8,7 +8,6 @@ Partial Friend Class form1
 
         Dim temp_string, foundFile As String
         Dim Selected_no, Start_Rec_no, IPF_File_no As Short
-        Dim File_line_no As Integer
         cancel_build = 0
 
         On Error Resume Next
@@ -47,7 +46,6 @@ Partial Friend Class form1
 
         Next i
 
-        File_line_no = UBound(IPF_Files)
         i = 0
         ' Only records with a non-blank project number are listed, packed from IPF_Files(1)
         ' upward; IPF_Rec keeps the record's own position, so gaps in Drainage_Recs do not shift
