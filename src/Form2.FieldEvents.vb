@@ -1,6 +1,3 @@
-Imports FarPoint.Win.Input
-
-
 Partial Friend Class Form2
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports FarPoint.Win.Input
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Friend Class Form2
     Inherits System.Windows.Forms.Form

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 
 Friend Class Plot_Select
     Inherits System.Windows.Forms.Form

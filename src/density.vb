@@ -1,9 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports System.Math
-Imports System.IO
-Imports System.Drawing.Printing
 
 Module DENSITY
 	
